@@ -19,6 +19,14 @@ Partial Public Class Form10
     Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button
 
+    Dim ocultar As Integer = 0
+    Dim objCon1 As SQLiteConnection
+    Dim objCoomand As SQLiteCommand
+    Dim adapter As SQLiteDataAdapter
+    Dim data As DataSet
+    Dim min, max, TipoCalculo As Integer
+    Public calculo1, calculo2, calculo3, calculo4, calculo5, calculo6 As Object
+
     Public Event KeyPress As System.Windows.Forms.KeyPressEventHandler
     Public Event QueryPageSettings As System.Drawing.Printing.QueryPageSettingsEventHandler
 
@@ -37,6 +45,30 @@ Partial Public Class Form10
             ocultar = 0
         End If
 
+    End Sub
+
+    Sub CargarNombres()
+
+        objCon1 = New SQLiteConnection(cadena_conexion)
+        objCon1.Open()
+
+        Try
+            Me.objCoomand = objCon1.CreateCommand
+
+            Me.objCoomand.CommandText = "Select Nombre, TipoCalculo FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
+            Me.objCoomand.Parameters.AddWithValue("@idItem", TextBox11.Text)
+            Me.objCoomand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
+
+            Dim lector As SQLiteDataReader = objCoomand.ExecuteReader()
+            If lector.Read() Then
+                Label1.Text = lector("Nombre")
+                TipoCalculo = lector("TipoCalculo")
+            End If
+            lector.Close()
+        Catch ex As Exception
+            MsgBox("No Existe Item")
+        End Try
+        objCon1.Close()
     End Sub
 
     Sub CargarFichaItem()

@@ -1,0 +1,1 @@
+CREATE TABLE Item (idItem INTEGER, idEtapa INTEGER, Nombre TEXT, TipoCalculo INTEGER, Ficha TEXT, Ejemplo TEXT);

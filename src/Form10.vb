@@ -437,4 +437,68 @@ Partial Public Class Form10
 
         End If
     End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        objCon1 = New SQLiteConnection(cadena_conexion)
+        objCon1.Open()
+
+        Try
+            Me.objCoomand = objCon1.CreateCommand
+
+            Me.objCoomand.CommandText = "Select min(idItem), max(idItem) FROM Item where idEtapa = @idEtapa;"
+            Me.objCoomand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
+
+            Dim lector As SQLiteDataReader = objCoomand.ExecuteReader()
+            lector.Read()
+            min = lector(0)
+            max = lector(1)
+            lector.Close()
+        Catch ex As Exception
+            MsgBox("No Existe Etapa")
+        End Try
+        objCon1.Close()
+
+        Button6.Show()
+        Button7.Show()
+        Call CargarNombres()
+        Call CargarFichaItem()
+        Call CargarEjemploItem()
+        Call discriminar()
+        Call reset()
+    End Sub
+
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        Call retroceder()
+    End Sub
+
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        Call avanzar()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Call ocultaritem()
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Call reset()
+    End Sub
+
+    Private Sub Cerrar_Click(sender As Object, e As EventArgs) Handles Cerrar.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Minimizar_Click(sender As Object, e As EventArgs) Handles Minimizar.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    ' Number inputs: digits, the culture's decimal separator and control keys such as Backspace.
+    Private Sub SoloNumeros(sender As Object, e As KeyPressEventArgs) Handles TextBox27.KeyPress, TextBox28.KeyPress,
+            TextBox29.KeyPress, TextBox30.KeyPress, TextBox31.KeyPress, TextBox33.KeyPress, TextBox34.KeyPress,
+            TextBox35.KeyPress, TextBox36.KeyPress, TextBox37.KeyPress, TextBox38.KeyPress, TextBox39.KeyPress,
+            TextBox40.KeyPress, TextBox41.KeyPress, TextBox42.KeyPress, TextBox43.KeyPress, TextBox44.KeyPress
+        If Not (Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse
+                e.KeyChar = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then
+            e.Handled = True
+        End If
+    End Sub
 End Class

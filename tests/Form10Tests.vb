@@ -39,4 +39,125 @@ Public Class Form10Tests
         Assert.Equal("1", f.TextBox12.Text)
         Assert.True(f.GroupBox9.Visible AndAlso f.GroupBox10.Visible)
     End Sub
+
+    <Fact>
+    Sub CargarNombresShowsTheItemName()
+        f.TextBox11.Text = "3"
+        f.CargarNombres()
+        Assert.Equal("Tres", f.Label1.Text)
+    End Sub
+
+    <Fact>
+    Sub CargarLoadsTheTypedItem()
+        Cargar("2")
+        Assert.Equal("Dos", f.Label1.Text)
+        Assert.Equal("Ficha dos", f.DataGridView1.Rows(0).Cells(0).Value)
+        Assert.Equal("1", f.TextBox2.Text)
+    End Sub
+
+    <Fact>
+    Sub ArrowsStepThroughItems()
+        Cargar("2")
+        f.Button7.PerformClick()
+        Assert.Equal("Tres", f.Label1.Text)
+        f.Button6.PerformClick()
+        f.Button6.PerformClick()
+        Assert.Equal("1", f.TextBox11.Text)
+        Assert.Equal("Uno", f.Label1.Text)
+    End Sub
+
+    <Fact>
+    Sub OcultarTogglesSecondSet()
+        f.Button1.PerformClick()
+        Assert.False(f.GroupBox9.Visible OrElse f.GroupBox10.Visible)
+        f.Button1.PerformClick()
+        Assert.True(f.GroupBox9.Visible AndAlso f.GroupBox10.Visible)
+    End Sub
+
+    <Fact>
+    Sub LimpiarResetsToTheTypeDefaults()
+        Cargar("1")
+        f.TextBox1.Text = "5"
+        f.Button3.PerformClick()
+        Assert.Equal("0", f.TextBox1.Text)
+    End Sub
+
+    <Fact>
+    Sub MinimizarAndCerrar()
+        f.Minimizar.PerformClick()
+        For espera = 1 To 25 ' the window manager minimizes in its own time
+            Application.DoEvents()
+            Threading.Thread.Sleep(40)
+        Next
+        Assert.Equal(FormWindowState.Minimized, f.WindowState)
+        f.Cerrar.PerformClick()
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Sub NumberInputsRefuseOtherKeys()
+        Dim caja27 = Caja("TextBox27")
+        Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each tecla In "7" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & ChrW(8) & "a-"
+            Dim e As New KeyPressEventArgs(tecla)
+            onKeyPress.Invoke(caja27, {e})
+            Assert.Equal(Char.IsLetter(tecla) OrElse tecla = "-"c, e.Handled)
+        Next
+    End Sub
+
+    <Fact>
+    Sub PostShowsTwoDecimalsAndRefusesText()
+        f.calculo1 = "12.5" : f.calculo2 = 1 : f.calculo3 = 1 : f.calculo4 = 1 : f.calculo5 = 1 : f.calculo6 = 1
+        f.post()
+        Assert.Equal("12.50", f.TextBox13.Text)
+        f.calculo1 = "doce"
+        Assert.Throws(Of InvalidCastException)(Sub() f.post())
+    End Sub
+
+    <Fact>
+    Sub FichaAndEjemploFillTheGrids()
+        f.TextBox11.Text = "4"
+        f.CargarFichaItem()
+        f.CargarEjemploItem()
+        Assert.Equal("Ficha cuatro", f.DataGridView1.Rows(0).Cells(0).Value)
+        Assert.Equal("Ejemplo cuatro", f.DataGridView4.Rows(0).Cells(0).Value)
+    End Sub
+
+    <Fact>
+    Sub DiscriminarFollowsTipoCalculo()
+        Cargar("1")
+        Assert.False(f.Label15.Visible)
+        Cargar("2")
+        Assert.True(f.Label15.Visible)
+        Cargar("3")
+        Assert.False(f.TextBox2.Visible OrElse f.Label66.Visible)
+    End Sub
+
+    <Fact>
+    Sub ArrowsHideAtTheEndsOfTheStage()
+        Cargar("4")
+        f.Button7.PerformClick()
+        Assert.False(f.Button7.Visible)
+        Assert.Equal("4", f.TextBox11.Text)
+        Cargar("1")
+        f.Button6.PerformClick()
+        Assert.False(f.Button6.Visible)
+        Assert.Equal("1", f.TextBox11.Text)
+    End Sub
+
+    <Fact>
+    Sub ResetType7LeavesTextBox36()
+        Caja("TextBox36").Text = "9"
+        Cargar("4")
+        Assert.Equal("1", Caja("TextBox35").Text)
+        Assert.Equal("9", Caja("TextBox36").Text)
+    End Sub
+
+    <Fact>
+    Sub UnknownItemLeavesTheGridsEmpty()
+        Cargar("1")
+        Cargar("99")
+        Assert.Equal(0, CType(f.DataGridView1.DataSource, DataTable).Rows.Count)
+        Assert.Equal(0, CType(f.DataGridView4.DataSource, DataTable).Rows.Count)
+    End Sub
 End Class

@@ -65,6 +65,8 @@ Partial Public Class Form10
                 TipoCalculo = lector("TipoCalculo")
             End If
             lector.Close()
+        Catch ex As SQLiteException
+            MsgBox(ex.Message)
         Catch ex As Exception
             MsgBox("No Existe Item")
         End Try
@@ -83,7 +85,7 @@ Partial Public Class Form10
 
             ' Both ids are passed as text from TextBox11 and TextBox12. A query that matches no
             ' row fills an empty grid without an error, so the message only appears when the query
-            ' or fill fails.
+            ' or fill fails: it then shows that error and empties the grid.
             Me.objCoomand.CommandText = "Select Ficha FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
             Me.objCoomand.Parameters.AddWithValue("@idItem", TextBox11.Text)
             Me.objCoomand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
@@ -96,7 +98,8 @@ Partial Public Class Form10
             adapter.Fill(data)
             DataGridView1.DataSource = data.Tables(0)
         Catch ex As Exception
-            MsgBox("No Existe Ficha")
+            DataGridView1.DataSource = Nothing
+            MsgBox(ex.Message)
         End Try
         objCon1.Close()
     End Sub
@@ -119,7 +122,8 @@ Partial Public Class Form10
             adapter.Fill(data)
             DataGridView4.DataSource = data.Tables(0)
         Catch ex As Exception
-            MsgBox("No Existe Ejemplo")
+            DataGridView4.DataSource = Nothing
+            MsgBox(ex.Message)
         End Try
         objCon1.Close()
     End Sub
@@ -453,6 +457,8 @@ Partial Public Class Form10
             min = lector(0)
             max = lector(1)
             lector.Close()
+        Catch ex As SQLiteException
+            MsgBox(ex.Message)
         Catch ex As Exception
             MsgBox("No Existe Etapa")
         End Try

@@ -33,6 +33,22 @@ Public Class Form10Tests
         f.Button4.PerformClick()
     End Sub
 
+    ' Runs accion, closing each message box it shows, and returns their texts.
+    Function Avisos(accion As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim reloj As New Timer With {.Interval = 100}
+        AddHandler reloj.Tick, Sub()
+                                   For Each aviso In Application.OpenForms.Cast(Of Form).Where(Function(v) v IsNot f).ToArray()
+                                       textos.Add(aviso.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(aviso))
+                                       aviso.Close()
+                                   Next
+                               End Sub
+        reloj.Start()
+        accion()
+        reloj.Dispose()
+        Return textos
+    End Function
+
     <Fact>
     Sub StartsOnFirstItemWithSecondSetShown()
         Assert.Equal("1", f.TextBox11.Text)
@@ -159,5 +175,16 @@ Public Class Form10Tests
         Cargar("99")
         Assert.Equal(0, CType(f.DataGridView1.DataSource, DataTable).Rows.Count)
         Assert.Equal(0, CType(f.DataGridView4.DataSource, DataTable).Rows.Count)
+    End Sub
+
+    <Fact>
+    Sub BrokenDatabaseShowsItsErrorAndEmptiesTheGrids()
+        Cargar("1")
+        IO.File.WriteAllText(archivo, "Esto no es una base de datos SQLite.")
+        Dim textos = Avisos(Sub() f.Button4.PerformClick())
+        Assert.Equal(4, textos.Count)
+        Assert.All(textos, Sub(t) Assert.Contains("not a database", t))
+        Assert.Null(f.DataGridView1.DataSource)
+        Assert.Null(f.DataGridView4.DataSource)
     End Sub
 End Class

@@ -21,7 +21,7 @@ Partial Public Class Form10
 
     Dim ocultar As Integer = 0
     Dim objCon1 As SQLiteConnection
-    Dim objCoomand As SQLiteCommand
+    Dim objCommand As SQLiteCommand
     Dim adapter As SQLiteDataAdapter
     Dim data As DataSet
     Dim min, max, TipoCalculo As Integer
@@ -53,13 +53,13 @@ Partial Public Class Form10
         objCon1.Open()
 
         Try
-            Me.objCoomand = objCon1.CreateCommand
+            Me.objCommand = objCon1.CreateCommand
 
-            Me.objCoomand.CommandText = "Select Nombre, TipoCalculo FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
-            Me.objCoomand.Parameters.AddWithValue("@idItem", TextBox11.Text)
-            Me.objCoomand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
+            Me.objCommand.CommandText = "Select Nombre, TipoCalculo FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
+            Me.objCommand.Parameters.AddWithValue("@idItem", TextBox11.Text)
+            Me.objCommand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
 
-            Dim lector As SQLiteDataReader = objCoomand.ExecuteReader()
+            Dim lector As SQLiteDataReader = objCommand.ExecuteReader()
             If lector.Read() Then
                 Label1.Text = lector("Nombre")
                 TipoCalculo = lector("TipoCalculo")
@@ -81,17 +81,17 @@ Partial Public Class Form10
         objCon1.Open()
 
         Try
-            Me.objCoomand = objCon1.CreateCommand
+            Me.objCommand = objCon1.CreateCommand
 
             ' Both ids are passed as text from TextBox11 and TextBox12. A query that matches no
             ' row fills an empty grid without an error, so the message only appears when the query
             ' or fill fails: it then shows that error and empties the grid.
-            Me.objCoomand.CommandText = "Select Ficha FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
-            Me.objCoomand.Parameters.AddWithValue("@idItem", TextBox11.Text)
-            Me.objCoomand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
+            Me.objCommand.CommandText = "Select Ficha FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
+            Me.objCommand.Parameters.AddWithValue("@idItem", TextBox11.Text)
+            Me.objCommand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
 
 
-            Me.adapter = New SQLiteDataAdapter(objCoomand)
+            Me.adapter = New SQLiteDataAdapter(objCommand)
             ' A new DataSet per call keeps the grid bound to its own table even after
             ' CargarEjemploItem replaces the shared data field.
             Me.data = New DataSet
@@ -110,14 +110,14 @@ Partial Public Class Form10
         objCon1.Open()
 
         Try
-            Me.objCoomand = objCon1.CreateCommand
+            Me.objCommand = objCon1.CreateCommand
 
-            Me.objCoomand.CommandText = "Select Ejemplo FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
-            Me.objCoomand.Parameters.AddWithValue("@idItem", TextBox11.Text)
-            Me.objCoomand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
+            Me.objCommand.CommandText = "Select Ejemplo FROM Item where idItem = @idItem and idEtapa = @idEtapa;"
+            Me.objCommand.Parameters.AddWithValue("@idItem", TextBox11.Text)
+            Me.objCommand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
 
 
-            Me.adapter = New SQLiteDataAdapter(objCoomand)
+            Me.adapter = New SQLiteDataAdapter(objCommand)
             Me.data = New DataSet
             adapter.Fill(data)
             DataGridView4.DataSource = data.Tables(0)
@@ -447,12 +447,12 @@ Partial Public Class Form10
         objCon1.Open()
 
         Try
-            Me.objCoomand = objCon1.CreateCommand
+            Me.objCommand = objCon1.CreateCommand
 
-            Me.objCoomand.CommandText = "Select min(idItem), max(idItem) FROM Item where idEtapa = @idEtapa;"
-            Me.objCoomand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
+            Me.objCommand.CommandText = "Select min(idItem), max(idItem) FROM Item where idEtapa = @idEtapa;"
+            Me.objCommand.Parameters.AddWithValue("@idEtapa", TextBox12.Text)
 
-            Dim lector As SQLiteDataReader = objCoomand.ExecuteReader()
+            Dim lector As SQLiteDataReader = objCommand.ExecuteReader()
             lector.Read()
             min = lector(0)
             max = lector(1)
